@@ -16,7 +16,7 @@ Partial Public Class Principal
     ''' Runs after a download ends, successful or not. The success message appears only if the
     ''' expected file exists.
     ''' </summary>
-    Private Sub run_down_now_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+    Private Sub run_down_now_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles run_down_now.RunWorkerCompleted
         lbl_status.Text = "Donwload concluído!"
         lbl_status.Update()
 
@@ -61,7 +61,7 @@ Partial Public Class Principal
 
     End Sub
 
-    Private Sub tsm_remover_on_Click(sender As Object, e As EventArgs)
+    Private Sub tsm_remover_on_Click(sender As Object, e As EventArgs) Handles tsm_remover_on.Click
         If Me.list_view_on.SelectedItems.Count <> 0 Then
             cms_list_bkp_on.Visible = False
             ' Columns 0, 1 and 2 are shown as description, size and date. Column 0 is also the
@@ -95,11 +95,11 @@ Partial Public Class Principal
         End If
     End Sub
 
-    Private Sub ExecutarToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ExecutarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExecutarToolStripMenuItem.Click
         cmd_inicia_backup.PerformClick()
     End Sub
 
-    Private Sub cmd_inicia_backup_Click(sender As Object, e As EventArgs)
+    Private Sub cmd_inicia_backup_Click(sender As Object, e As EventArgs) Handles cmd_inicia_backup.Click
         tb_control.SelectedTab = geral
         ' One button both starts and cancels. While either worker is busy a click requests
         ' cancellation of both, and the button stays disabled until the run ends.
@@ -113,11 +113,11 @@ Partial Public Class Principal
         End If
     End Sub
 
-    Private Sub ExecutarBackupOfflineToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ExecutarBackupOfflineToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExecutarBackupOfflineToolStripMenuItem.Click
         cmd_inicia_backup_ext.PerformClick()
     End Sub
 
-    Private Sub cmd_bkp_ext_Click(sender As Object, e As EventArgs)
+    Private Sub cmd_bkp_ext_Click(sender As Object, e As EventArgs) Handles cmd_inicia_backup_ext.Click
         tb_control.SelectedTab = bkpoff
         ' An external run needs both bkp_externo and the text box filled. Otherwise the user picks
         ' a folder first, and it is saved with gravar_conf_ext.
@@ -160,7 +160,7 @@ Partial Public Class Principal
     ''' <summary>
     ''' Keeps the text box and bkp_externo in step and saves the choice at once.
     ''' </summary>
-    Private Sub cmd_dest_bkp_ext_Click(sender As Object, e As EventArgs)
+    Private Sub cmd_dest_bkp_ext_Click(sender As Object, e As EventArgs) Handles cmd_dest_bkp_ext.Click
         If (FolderBrowserDialog.ShowDialog() = DialogResult.OK) Then
             If Not (FolderBrowserDialog.SelectedPath.ToString = "") Then
                 txt_destino_bkp_ext.Text = FolderBrowserDialog.SelectedPath.ToString()
@@ -172,7 +172,7 @@ Partial Public Class Principal
         End If
     End Sub
 
-    Private Sub cmd_open_bkp_off_Click(sender As Object, e As EventArgs)
+    Private Sub cmd_open_bkp_off_Click(sender As Object, e As EventArgs) Handles cmd_open_bkp_off.Click
         ' The text box tells whether a destination is configured, but the folder opened is
         ' bkp_externo.
         If Not txt_destino_bkp_ext.Text = "" Then
@@ -195,7 +195,7 @@ Partial Public Class Principal
         End If
     End Sub
 
-    Public Sub run_backup_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
+    Public Sub run_backup_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles run_backup.DoWork
         ' Starts optimistic. Each base below replaces the value with its own result.
         bkp_sem_erros = True
         botoes_ativar_desativar("desativar")
@@ -362,6 +362,7 @@ sair_cancelado:
         End If
 
         botoes_ativar_desativar("ativar")
+        bkp_externo_run = False
 
         ' Started and not joined, so DoWork returns while the list is still being reloaded.
         Dim thr_carr_dados As New Threading.Thread(AddressOf carrega_dados)
