@@ -96,6 +96,8 @@ Partial Public Class Principal
     End Sub
 
     Private Sub ExecutarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExecutarToolStripMenuItem.Click
+        ' A button on a hidden tab takes no click.
+        tb_control.SelectedTab = geral
         cmd_inicia_backup.PerformClick()
     End Sub
 
@@ -114,6 +116,7 @@ Partial Public Class Principal
     End Sub
 
     Private Sub ExecutarBackupOfflineToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExecutarBackupOfflineToolStripMenuItem.Click
+        tb_control.SelectedTab = bkpoff
         cmd_inicia_backup_ext.PerformClick()
     End Sub
 

@@ -314,6 +314,8 @@ Partial Public Class Principal
             conexao.Password = If(inf_login_senha, senha, "masterkey")
             Dim fb_backup As New FbBackup(conexao.ToString())
             fb_backup.BackupFiles.Add(New FbBackupFile(bkp_file))
+            ' Verbose makes Execute wait until the server has written the whole file.
+            fb_backup.Verbose = True
             fb_backup.Execute()
 
             If GetDownloadSize(bkp_file) = 0 Then

@@ -2,6 +2,7 @@ Public Class InicioTestes
 
     <Fact>
     Public Sub Inicio_mostra_as_configuracoes_e_bloqueia()
+        Tela.Inicia()
         Dim p = Tela.Principal()
         Tela.Executa(Sub()
                          Assert.Equal("prinedor Backup", p.Text)

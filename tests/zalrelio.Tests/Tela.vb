@@ -10,25 +10,44 @@ Public Class Tela
 
     Public Shared ReadOnly Pasta As String = Path.Combine(Path.GetTempPath(), "prinedor_testes")
     Private Shared _principal As zalrelio.Principal
+    Private Shared _invocador As Control
 
     Public Shared Function Principal() As zalrelio.Principal
         If _principal Is Nothing Then
-            LimpaPasta(Pasta)
-            EscreveConfig("db_origens=" + Path.Combine(Pasta, "BASE1.FDB") + ";" + Path.Combine(Pasta, "BASE2.FDB"))
+            Inicia()
+        End If
+        Return _principal
+    End Function
+
+    ''' <summary>
+    ''' Starts the program anew, with a settings file of its own. Mono's forms post the
+    ''' BackgroundWorker's events to the first window thread, so every start uses that thread.
+    ''' </summary>
+    Public Shared Sub Inicia()
+        If _invocador Is Nothing Then
             Dim pronto As New ManualResetEvent(False)
             Dim ui As New Thread(Sub()
-                                     _principal = Global.zalrelio.My.MyProject.Forms.Principal
-                                     AddHandler _principal.Shown, Sub() pronto.Set()
-                                     Application.Run(_principal)
+                                     _invocador = New Control()
+                                     _invocador.CreateControl()
+                                     pronto.Set()
+                                     Application.Run()
                                  End Sub)
             ui.SetApartmentState(ApartmentState.STA)
             ui.IsBackground = True
             ui.Start()
-            pronto.WaitOne(30000)
-            Espera(Function() Executa(Function() Not _principal.lbl_load_bkps.Visible))
+            pronto.WaitOne()
         End If
-        Return _principal
-    End Function
+        LimpaPasta(Pasta)
+        EscreveConfig("db_origens=" + Path.Combine(Pasta, "BASE1.FDB") + ";" + Path.Combine(Pasta, "BASE2.FDB"))
+        _invocador.Invoke(Sub()
+                              If _principal IsNot Nothing Then
+                                  _principal.Close()
+                              End If
+                              _principal = Global.zalrelio.My.MyProject.Forms.Principal
+                              _principal.Show()
+                          End Sub)
+        Espera(Function() Executa(Function() Not _principal.lbl_load_bkps.Visible))
+    End Sub
 
     ''' <summary>Writes the settings file in the program's folder.</summary>
     Public Shared Sub EscreveConfig(ParamArray extras() As String)
