@@ -30,7 +30,7 @@ Partial Public Class Principal
         msg_tray = ler_conf("config", "msg_tray") = "1"
         bkp_destino = ler_conf("config", "bkp_destino")
         If bkp_destino = "" Then
-            bkp_destino = My.Application.Info.DirectoryPath + "\backup"
+            bkp_destino = Path.Combine(My.Application.Info.DirectoryPath, "backup")
         End If
         bkp_externo = ler_conf("config", "bkp_externo")
         txt_destino_bkp_ext.Text = bkp_externo
