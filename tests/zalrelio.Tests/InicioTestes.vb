@@ -1,5 +1,12 @@
 Public Class InicioTestes
 
+    Private Shared Sub ConfereBloqueado(p As zalrelio.Principal)
+        Tela.Executa(Sub()
+                         Assert.False(p.cmd_inicia_backup.Enabled)
+                         Assert.Equal("Login", p.LoginToolStripMenuItem.Text)
+                     End Sub)
+    End Sub
+
     <Fact>
     Public Sub Inicio_mostra_as_configuracoes_e_bloqueia()
         Tela.Inicia()
@@ -27,10 +34,7 @@ Public Class InicioTestes
                          Assert.Equal("Bloquear", p.LoginToolStripMenuItem.Text)
                      End Sub)
         Tela.Bloqueia()
-        Tela.Executa(Sub()
-                         Assert.False(p.cmd_inicia_backup.Enabled)
-                         Assert.Equal("Login", p.LoginToolStripMenuItem.Text)
-                     End Sub)
+        ConfereBloqueado(p)
     End Sub
 
     <Fact>
@@ -40,10 +44,7 @@ Public Class InicioTestes
         Tela.Entra("errada", False)
         Assert.Equal("Senha incorreta!", Tela.Responde())
         Tela.Entra("")
-        Tela.Executa(Sub()
-                         Assert.False(p.cmd_inicia_backup.Enabled)
-                         Assert.Equal("Login", p.LoginToolStripMenuItem.Text)
-                     End Sub)
+        ConfereBloqueado(p)
     End Sub
 
     <Fact>
