@@ -393,6 +393,7 @@ Partial Public Class Principal
                 dest_down_file = Me.list_view_on.SelectedItems(0).SubItems(0).Text
                 botoes_ativar_desativar("desativar")
                 cmd_inicia_backup.Enabled = False
+                cmd_inicia_backup_ext.Enabled = True
                 lbl_status.Text = "Baixando arquivo: " + dest_down_file
                 run_down_now.RunWorkerAsync()
             End If

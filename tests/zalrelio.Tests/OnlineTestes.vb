@@ -66,6 +66,7 @@ Public Class OnlineTestes
         Tela.Espera(Function() File.Exists(log_explorer) AndAlso File.ReadAllText(log_explorer).Contains("BASE2_02-12-2026_10-00-00.zip"))
         Assert.StartsWith("explorer.exe " + pasta_down, File.ReadAllText(log_explorer))
         Tela.Executa(Sub() Assert.True(p.cmd_inicia_backup.Enabled))
+        Tela.Executa(Sub() Assert.True(p.cmd_inicia_backup_ext.Enabled))
     End Sub
 
     <Fact>
