@@ -44,9 +44,24 @@ Public Class Tela
                                   _principal.Close()
                               End If
                               _principal = Global.zalrelio.My.MyProject.Forms.Principal
+                              SemBufferDuplo(_principal)
                               _principal.Show()
                           End Sub)
         Espera(Function() Executa(Function() Not _principal.lbl_load_bkps.Visible))
+    End Sub
+
+    ''' <summary>
+    ''' The backup's worker thread changes labels and progress bars, as on Windows. Mono keeps a
+    ''' region per double-buffered control that Invalidate replaces and painting trims, and the two
+    ''' threads then corrupt it; drawn straight to the window, the controls keep no such region.
+    ''' </summary>
+    Private Shared Sub SemBufferDuplo(controle As Control)
+        Dim privado = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        GetType(Control).GetMethod("SetStyle", privado).Invoke(controle, {ControlStyles.OptimizedDoubleBuffer Or ControlStyles.DoubleBuffer, False})
+        GetType(Control).GetField("force_double_buffer", privado)?.SetValue(controle, False)
+        For Each filho As Control In controle.Controls
+            SemBufferDuplo(filho)
+        Next
     End Sub
 
     ''' <summary>Writes the settings file in the program's folder.</summary>
