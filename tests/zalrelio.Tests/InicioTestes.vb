@@ -18,9 +18,8 @@ Public Class InicioTestes
                          Assert.Equal(Path.Combine(Tela.Pasta, "local"), p.txt_destino_bkp_ext.Text)
                          Assert.Equal({Path.Combine(Tela.Pasta, "BASE1.FDB"), Path.Combine(Tela.Pasta, "BASE2.FDB")}, p.list_view_bancos.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).OrderBy(Function(t) t))
                          Assert.Equal("2", p.lbl_n_banco.Text)
-                         Assert.False(p.cmd_inicia_backup.Enabled)
-                         Assert.Equal("Login", p.LoginToolStripMenuItem.Text)
                      End Sub)
+        ConfereBloqueado(p)
     End Sub
 
     <Fact>
