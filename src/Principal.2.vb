@@ -70,17 +70,18 @@ Partial Public Class Principal
                 Try
                     Dim file_rem As String = Me.list_view_on.SelectedItems(0).SubItems(0).Text
 
-                    Dim ftp_remover As New FluentFTP.FtpClient(host_ftp, host_ftp_login.ToString(), host_ftp_senha.ToString())
-                    ' Explicit FTPS: the connection starts plain and is upgraded to TLS before
-                    ' login.
-                    ftp_remover.Config.EncryptionMode = FluentFTP.FtpEncryptionMode.Explicit
-                    ftp_remover.Config.ValidateAnyCertificate = False
+                    Using ftp_remover As New FluentFTP.FtpClient(host_ftp, host_ftp_login.ToString(), host_ftp_senha.ToString())
+                        ' Explicit FTPS: the connection starts plain and is upgraded to TLS before
+                        ' login.
+                        ftp_remover.Config.EncryptionMode = FluentFTP.FtpEncryptionMode.Explicit
+                        ftp_remover.Config.ValidateAnyCertificate = False
 
-                    ftp_remover.Connect()
-                    ' Backups sit in a remote folder named by cnpj, so the path is built as
-                    ' cnpj/file.
-                    ftp_remover.DeleteFile(cnpj + "/" + file_rem)
-                    ftp_remover.Disconnect()
+                        ftp_remover.Connect()
+                        ' Backups sit in a remote folder named by cnpj, so the path is built as
+                        ' cnpj/file.
+                        ftp_remover.DeleteFile(cnpj + "/" + file_rem)
+                        ftp_remover.Disconnect()
+                    End Using
 
                     ' Reloads the list so the deleted backup disappears.
                     cmd_update_data.PerformClick()
@@ -127,17 +128,18 @@ Partial Public Class Principal
         If (bkp_externo = "") Or (txt_destino_bkp_ext.Text = "") Then
             If (FolderBrowserDialog.ShowDialog() = DialogResult.OK) Then
                 If Not (FolderBrowserDialog.SelectedPath.ToString = "") Then
+                    txt_destino_bkp_ext.Text = FolderBrowserDialog.SelectedPath.ToString()
                     bkp_externo = FolderBrowserDialog.SelectedPath.ToString()
                     gravar_conf_ext()
-                    ' Set before starting so DoWork sends progress and messages to the external
-                    ' tab.
-                    bkp_externo_run = True
                     If (run_backup.IsBusy = True) Or (client.IsBusy = True) Then
                         cmd_inicia_backup_ext.Text = "Cancelando, aguarde..."
                         cmd_inicia_backup_ext.Enabled = False
                         run_backup.CancelAsync()
                         client.CancelAsync()
                     Else
+                        ' Set before starting so DoWork sends progress and messages to the
+                        ' external tab; a run already going keeps its own tab.
+                        bkp_externo_run = True
                         run_backup.RunWorkerAsync()
                     End If
                 Else
@@ -147,7 +149,6 @@ Partial Public Class Principal
         Else
             ' The configuration is saved again before each external run, even when the folder is
             ' unchanged.
-            bkp_externo_run = True
             gravar_conf_ext()
             If (run_backup.IsBusy = True) Or (client.IsBusy = True) Then
                 cmd_inicia_backup_ext.Text = "Cancelando, aguarde..."
@@ -155,6 +156,7 @@ Partial Public Class Principal
                 client.CancelAsync()
                 run_backup.CancelAsync()
             Else
+                bkp_externo_run = True
                 run_backup.RunWorkerAsync()
             End If
         End If
@@ -199,7 +201,7 @@ Partial Public Class Principal
     End Sub
 
     Public Sub run_backup_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles run_backup.DoWork
-        ' Starts optimistic. Each base below replaces the value with its own result.
+        ' Starts optimistic. A base that fails sets it False for the rest of the run.
         bkp_sem_erros = True
         botoes_ativar_desativar("desativar")
         Try
@@ -277,11 +279,11 @@ Partial Public Class Principal
                 ' bkp_tipo True copies the database file directly. False goes through
                 ' gera_backup_fdb with the server and credentials.
                 If bkp_tipo = True Then
-                    ' Each base overwrites bkp_sem_erros, so the final message and alert reflect
-                    ' only the last base processed.
-                    bkp_sem_erros = gera_backup_copiar(bases_host, bkp_destino, bkp_nome, True, True)
+                    ' Every base runs, and one failure is enough to end the run with the error
+                    ' message and alert.
+                    bkp_sem_erros = gera_backup_copiar(bases_host, bkp_destino, bkp_nome, True, True) And bkp_sem_erros
                 Else
-                    bkp_sem_erros = gera_backup_fdb(bkp_host, inf_login_senha, db_login, db_senha, bases_host, bkp_destino, bkp_nome, True, True)
+                    bkp_sem_erros = gera_backup_fdb(bkp_host, inf_login_senha, db_login, db_senha, bases_host, bkp_destino, bkp_nome, True, True) And bkp_sem_erros
                 End If
             End If
 

@@ -88,6 +88,15 @@ Public Class BackupTestes
     End Sub
 
     <Fact>
+    Public Sub Banco_que_falha_antes_do_ultimo_termina_com_erro()
+        Tela.EscreveConfig("db_origens=" + Path.Combine(Tela.Pasta, "NAO_EXISTE.FDB") + ";" + Path.Combine(Tela.Pasta, "BASE1.FDB"))
+        Tela.Clica(Sub() p.ExecutarToolStripMenuItem.PerformClick())
+        Assert.StartsWith("Erro ao gerar copia de backup: Arquivo para Backup não encontrado. VERIFIQUE!", Tela.Responde())
+        Assert.Equal("Envio executado com erro. VERIFIQUE! | Backup executado com erro. VERIFIQUE!", Conclui(p.lbl_status))
+        Assert.Equal({"BASE1_"}, Arquivos(Tela.PastaFtp()).Select(Function(z) z.Substring(0, 6)))
+    End Sub
+
+    <Fact>
     Public Sub Clique_durante_o_backup_cancela()
         Tela.Executa(Sub()
                          p.tb_control.SelectedTab = p.geral
