@@ -121,7 +121,7 @@ Partial Public Class Principal
         cmd_inicia_backup_ext.PerformClick()
     End Sub
 
-    Private Sub cmd_bkp_ext_Click(sender As Object, e As EventArgs) Handles cmd_inicia_backup_ext.Click
+    Private Sub cmd_inicia_backup_ext_Click(sender As Object, e As EventArgs) Handles cmd_inicia_backup_ext.Click
         tb_control.SelectedTab = bkpoff
         ' An external run needs both bkp_externo and the text box filled. Otherwise the user picks
         ' a folder first, and it is saved with gravar_conf_ext.
@@ -252,10 +252,10 @@ Partial Public Class Principal
         If Not bkp_externo_run Then
             ' manut_backup runs on its own thread but is joined at once, so DoWork waits for it
             ' before loading the bases. This happens only on online runs.
-            Dim thr_avisos_bkp_nao_enviado As New Threading.Thread(AddressOf manut_backup)
-            thr_avisos_bkp_nao_enviado.Start()
+            Dim thr_manut_backup As New Threading.Thread(AddressOf manut_backup)
+            thr_manut_backup.Start()
 
-            thr_avisos_bkp_nao_enviado.Join()
+            thr_manut_backup.Join()
         End If
 
         If Not bkp_externo_run Then
@@ -474,7 +474,7 @@ sair_cancelado:
             Try
                 ' A size of zero counts as a failed copy. An exception from the size check goes to
                 ' the handler below, which also re-enables the buttons.
-                If GetDownloadSize(bkp_file.ToString()) = 0 Then
+                If GetFileSize(bkp_file.ToString()) = 0 Then
                     If Not Me.WindowState = FormWindowState.Minimized Then
                         MsgBox("Erro ao gerar copia de backup: Arquivo com tamanho incorreto ou zerado!", MsgBoxStyle.Critical, sisnome)
                     Else

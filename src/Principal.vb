@@ -182,7 +182,7 @@ Partial Public Class Principal
         End Try
     End Sub
 
-    Public Function GetDownloadSize(arquivo As String) As Long
+    Public Function GetFileSize(arquivo As String) As Long
         Return New FileInfo(arquivo).Length
     End Function
 
@@ -318,7 +318,7 @@ Partial Public Class Principal
             fb_backup.Verbose = True
             fb_backup.Execute()
 
-            If GetDownloadSize(bkp_file) = 0 Then
+            If GetFileSize(bkp_file) = 0 Then
                 Throw New Exception("Arquivo com tamanho incorreto ou zerado!")
             End If
             mostra_progresso(74, "Backup concluído!")

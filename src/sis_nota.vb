@@ -9,7 +9,7 @@ Public Class sis_nota
     ''' instance, and the close button disposes the instance, so each opening starts from an empty
     ''' ListBox.
     ''' </summary>
-    Private Sub sobre_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub sis_nota_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' This replaces the "#" title set in InitializeComponent, so the window shows the program
         ' name. It runs in Load, before the form is first painted, so the "#" title never appears
