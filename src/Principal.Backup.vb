@@ -70,7 +70,7 @@ Partial Public Class Principal
                 Try
                     Dim file_rem As String = Me.list_view_on.SelectedItems(0).SubItems(0).Text
 
-                    Using ftp_remover As New FluentFTP.FtpClient(host_ftp, host_ftp_login.ToString(), host_ftp_senha.ToString())
+                    Using ftp_remover As New FluentFTP.FtpClient(host_ftp, host_ftp_login, host_ftp_senha)
                         ' Explicit FTPS: the connection starts plain and is upgraded to TLS before
                         ' login.
                         ftp_remover.Config.EncryptionMode = FluentFTP.FtpEncryptionMode.Explicit
@@ -127,9 +127,9 @@ Partial Public Class Principal
         ' a folder first, and it is saved with gravar_conf_ext.
         If (bkp_externo = "") Or (txt_destino_bkp_ext.Text = "") Then
             If (FolderBrowserDialog.ShowDialog() = DialogResult.OK) Then
-                If Not (FolderBrowserDialog.SelectedPath.ToString = "") Then
-                    txt_destino_bkp_ext.Text = FolderBrowserDialog.SelectedPath.ToString()
-                    bkp_externo = FolderBrowserDialog.SelectedPath.ToString()
+                If Not (FolderBrowserDialog.SelectedPath = "") Then
+                    txt_destino_bkp_ext.Text = FolderBrowserDialog.SelectedPath
+                    bkp_externo = FolderBrowserDialog.SelectedPath
                     gravar_conf_ext()
                     If (run_backup.IsBusy = True) Or (client.IsBusy = True) Then
                         cmd_inicia_backup_ext.Text = "Cancelando, aguarde..."
@@ -167,9 +167,9 @@ Partial Public Class Principal
     ''' </summary>
     Private Sub cmd_dest_bkp_ext_Click(sender As Object, e As EventArgs) Handles cmd_dest_bkp_ext.Click
         If (FolderBrowserDialog.ShowDialog() = DialogResult.OK) Then
-            If Not (FolderBrowserDialog.SelectedPath.ToString = "") Then
-                txt_destino_bkp_ext.Text = FolderBrowserDialog.SelectedPath.ToString()
-                bkp_externo = FolderBrowserDialog.SelectedPath.ToString()
+            If Not (FolderBrowserDialog.SelectedPath = "") Then
+                txt_destino_bkp_ext.Text = FolderBrowserDialog.SelectedPath
+                bkp_externo = FolderBrowserDialog.SelectedPath
                 gravar_conf_ext()
             Else
                 MsgBox("Atenção: Verifique o local do backup selecionado e tente novamente!", MsgBoxStyle.Critical, sisnome)
@@ -397,10 +397,10 @@ sair_cancelado:
 
             Dim file_origem As String = New IO.FileInfo(db_origem).Name
             If Not bkp_externo_run Then
-                lbl_status.Text = "Processando copia do arquivo: " + file_origem.ToString()
+                lbl_status.Text = "Processando copia do arquivo: " + file_origem
                 lbl_status.Update()
             Else
-                lbl_status_ext.Text = "Processando copia do arquivo: " + file_origem.ToString()
+                lbl_status_ext.Text = "Processando copia do arquivo: " + file_origem
                 lbl_status_ext.Update()
             End If
 
@@ -412,14 +412,14 @@ sair_cancelado:
 
             ' Checked after the host prefix has been stripped, so the test applies to the local
             ' path.
-            If Not File.Exists(db_origem.ToString()) Then
+            If Not File.Exists(db_origem) Then
                 If Not Me.WindowState = FormWindowState.Minimized Then
-                    MsgBox("Erro ao gerar copia de backup: Arquivo para Backup não encontrado. VERIFIQUE!" + vbCrLf + vbCrLf + db_origem.ToString(), MsgBoxStyle.Critical, sisnome)
+                    MsgBox("Erro ao gerar copia de backup: Arquivo para Backup não encontrado. VERIFIQUE!" + vbCrLf + vbCrLf + db_origem, MsgBoxStyle.Critical, sisnome)
                 Else
                     If msg_tray Then
                         NotifyIcon.Visible = True
                         NotifyIcon.BalloonTipTitle = sisnome
-                        NotifyIcon.BalloonTipText = "Erro ao gerar copia de backup: Arquivo para Backup não encontrado. VERIFIQUE!" + vbCrLf + db_origem.ToString()
+                        NotifyIcon.BalloonTipText = "Erro ao gerar copia de backup: Arquivo para Backup não encontrado. VERIFIQUE!" + vbCrLf + db_origem
                         NotifyIcon.BalloonTipIcon = ToolTipIcon.Error
                         NotifyIcon.ShowBalloonTip(200)
                     End If
@@ -446,13 +446,13 @@ sair_cancelado:
             If inf_datetime Then
                 ' Overwrite is on. With the timestamp prefix every run gets a new name, at
                 ' one-second resolution.
-                File.Copy(db_origem.ToString(), bkp_destino.ToString() + "\" + dat_file + "_" + file_origem.ToString(), True)
-                bkp_file = bkp_destino.ToString() + "\" + dat_file + "_" + file_origem.ToString()
+                File.Copy(db_origem, bkp_destino + "\" + dat_file + "_" + file_origem, True)
+                bkp_file = bkp_destino + "\" + dat_file + "_" + file_origem
             Else
                 ' Without the timestamp the copy keeps the database's own name, so each run
                 ' replaces the previous copy in bkp_destino.
-                File.Copy(db_origem.ToString(), bkp_destino.ToString() + "\" + file_origem.ToString(), True)
-                bkp_file = bkp_destino.ToString() + "\" + file_origem.ToString()
+                File.Copy(db_origem, bkp_destino + "\" + file_origem, True)
+                bkp_file = bkp_destino + "\" + file_origem
             End If
 
             If bkp_externo <> "" Then
@@ -460,8 +460,8 @@ sair_cancelado:
                     ' The external copy always gets the timestamp prefix, whatever inf_datetime
                     ' says. A failure here stops the function only for an external run; an online
                     ' run carries on without it.
-                    File.Copy(db_origem.ToString(), bkp_externo + "\" + dat_file + "_" + file_origem.ToString(), True)
-                    bkp_file_ext = bkp_externo + "\" + dat_file + "_" + file_origem.ToString()
+                    File.Copy(db_origem, bkp_externo + "\" + dat_file + "_" + file_origem, True)
+                    bkp_file_ext = bkp_externo + "\" + dat_file + "_" + file_origem
                 Catch ex As Exception
                     If bkp_externo_run = True Then
                         MsgBox("Erro ao copiar arquivo de backup: " + ex.Message, MsgBoxStyle.Critical, sisnome)
@@ -474,7 +474,7 @@ sair_cancelado:
             Try
                 ' A size of zero counts as a failed copy. An exception from the size check goes to
                 ' the handler below, which also re-enables the buttons.
-                If GetFileSize(bkp_file.ToString()) = 0 Then
+                If GetFileSize(bkp_file) = 0 Then
                     If Not Me.WindowState = FormWindowState.Minimized Then
                         MsgBox("Erro ao gerar copia de backup: Arquivo com tamanho incorreto ou zerado!", MsgBoxStyle.Critical, sisnome)
                     Else
@@ -546,9 +546,7 @@ sair_cancelado:
             ' Compression failure ends this base with False before the external copy and the
             ' upload.
             If compact Then
-                Dim cfile As Boolean
-                cfile = compact_file(bkp_file.ToString(), bkp_destino.ToString(), bkp_nome, True)
-                If Not cfile Then
+                If Not compact_file(bkp_file, bkp_destino, bkp_nome, True) Then
                     gera_backup_copiar = False
                     Exit Function
                 End If
@@ -567,9 +565,9 @@ sair_cancelado:
                     ' compact is False they keep whatever they held before. The raw external copy
                     ' is deleted only after the archive copy succeeds, so a failed copy leaves the
                     ' raw file in place.
-                    File.Copy(bkp_zip.ToString(), bkp_externo + "\" + bkp_zip_name.ToString(), True)
-                    If File.Exists(bkp_file_ext.ToString()) Then
-                        File.Delete(bkp_file_ext.ToString())
+                    File.Copy(bkp_zip, bkp_externo + "\" + bkp_zip_name, True)
+                    If File.Exists(bkp_file_ext) Then
+                        File.Delete(bkp_file_ext)
                     End If
                 Catch ex As Exception
                     If bkp_externo_run = True Then
@@ -581,7 +579,7 @@ sair_cancelado:
             ' Upload runs last, after the archive is in bkp_destino and the external folder. A
             ' failed upload marks the base as failed.
             If envia_ftp Then
-                If Not CBool(envia_bkp_ftp(bkp_zip)) Then
+                If Not envia_bkp_ftp(bkp_zip) Then
                     gera_backup_copiar = False
                     Exit Function
                 End If

@@ -7,10 +7,7 @@ Imports FirebirdSql.Data.Services
 Partial Public Class Principal
 
     Private TargetDT As DateTime
-    ''' <summary>
-    ''' The string is converted to Double at run time, giving thirty minutes.
-    ''' </summary>
-    Private CountDownFrom As TimeSpan = TimeSpan.FromMinutes("30")
+    Private CountDownFrom As TimeSpan = TimeSpan.FromMinutes(30)
     Private fim_upload = 0
 
     Public Sub New()
@@ -104,7 +101,7 @@ Partial Public Class Principal
     End Sub
 
     Private Function conecta_ftp() As FluentFTP.FtpClient
-        Dim ftp As New FluentFTP.FtpClient(host_ftp, host_ftp_login.ToString(), host_ftp_senha.ToString())
+        Dim ftp As New FluentFTP.FtpClient(host_ftp, host_ftp_login, host_ftp_senha)
         ftp.Config.EncryptionMode = FluentFTP.FtpEncryptionMode.Explicit
         ftp.Config.ValidateAnyCertificate = False
         ftp.Connect()
@@ -332,7 +329,7 @@ Partial Public Class Principal
 
             If bkp_externo <> "" Then
                 Try
-                    File.Copy(bkp_zip.ToString(), bkp_externo + "\" + bkp_zip_name.ToString(), True)
+                    File.Copy(bkp_zip, bkp_externo + "\" + bkp_zip_name, True)
                 Catch ex As Exception
                     If bkp_externo_run = True Then
                         MsgBox("Erro ao copiar arquivo de backup: " + ex.Message, MsgBoxStyle.Critical, sisnome)
@@ -389,7 +386,7 @@ Partial Public Class Principal
     Private Sub tsm_baixar_arquivo_Click(sender As Object, e As EventArgs) Handles tsm_baixar_arquivo.Click
         If Me.list_view_on.SelectedItems.Count <> 0 Then
             If (FolderBrowserDialog.ShowDialog() = DialogResult.OK) Then
-                dest_down = FolderBrowserDialog.SelectedPath.ToString()
+                dest_down = FolderBrowserDialog.SelectedPath
                 dest_down_file = Me.list_view_on.SelectedItems(0).SubItems(0).Text
                 botoes_ativar_desativar("desativar")
                 cmd_inicia_backup.Enabled = False
